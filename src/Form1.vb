@@ -14,6 +14,8 @@ Public Class Form1
             .NumberFormat = New NumberFormatInfo With {.NumberDecimalSeparator = "."},
             .DateTimeFormat = New DateTimeFormatInfo With {.DateSeparator = ".", .ShortDatePattern = "dd.MM.yyyy"}
         }
+        ' Under Mono the setter above changes only the UI culture; CDate reads the thread's culture.
+        Threading.Thread.CurrentThread.CurrentCulture = Application.CurrentCulture
     End Sub
 
 
