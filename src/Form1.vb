@@ -157,9 +157,11 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Runs on every row selection change, keeping the selected total and button states in step.
+    ''' Runs on every row selection change, keeping the selected total and button states in step;
+    ''' it runs again once a click or key has finished, as Mono updates SelectedRows after
+    ''' RowStateChanged.
     ''' </summary>
-    Private Sub DGV1_RowStateChanged(sender As Object, e As DataGridViewRowStateChangedEventArgs) Handles DGV1.RowStateChanged
+    Private Sub DGV1_RowStateChanged(sender As Object, e As EventArgs) Handles DGV1.RowStateChanged, DGV1.MouseUp, DGV1.KeyUp
         SelectedTotal.Text = GetTotal(DGV1, True)
         btnDeleteSelectedRecords.Enabled = DGV1.SelectedRows.Count <> 0
         btnEditSelectedRecord.Enabled = DGV1.SelectedRows.Count = 1

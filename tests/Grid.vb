@@ -22,6 +22,13 @@ Public MustInherit Class Grid
         Return SeaServiceCalculator.My.Forms.Form1.DGV1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(name).Value)).ToArray()
     End Function
 
+    ''' <summary>Selects a row as a click does, or adds it to the selection as a Ctrl+click does.</summary>
+    Protected Shared Sub SelectRow(index As Integer, Optional addToSelection As Boolean = False)
+        Dim grid = SeaServiceCalculator.My.Forms.Form1.DGV1
+        If addToSelection Then grid.Rows(index).Selected = True Else grid.CurrentCell = grid.Rows(index).Cells(0)
+        Raise(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
+
     ''' <summary>Raises a protected On... method of a control, as Windows Forms does for a click or key.</summary>
     Protected Shared Sub Raise(ctrl As Control, method As String, e As EventArgs)
         ctrl.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctrl, {e})
