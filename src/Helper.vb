@@ -40,8 +40,8 @@ Module Helper
                 CurrentLine &= Cell.Value & "|"
             Next
 
-            ' Trim drops the separator left after the last cell.
-            ListOfRowsForSaving.Add(CurrentLine.Trim("|"c))
+            ' TrimEnd drops the separator left after the last cell; empty first cells keep theirs.
+            ListOfRowsForSaving.Add(CurrentLine.TrimEnd("|"c))
 
         Next
 
@@ -67,9 +67,9 @@ Module Helper
             Dim Years As Integer = CInt(DateAndTime.DateDiff(DateInterval.Month, fromDate.AddMonths(1), toDate))
             Dim CurrentValue As Integer = 0
 
-            ' A period starting on the 1st counts its first month as whole; only month numbers are
-            ' compared here, not years.
-            If fromDate.Day = 1 And toDate.Month > fromDate.Month Then
+            ' A period starting on the 1st counts its first month as whole when it ends in a later
+            ' month, whatever the year.
+            If fromDate.Day = 1 And DateAndTime.DateDiff(DateInterval.Month, fromDate, toDate) > 0 Then
                 Days = 0
                 Years += 1
             End If
