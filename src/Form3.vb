@@ -5,15 +5,15 @@ Imports System.Linq
 Imports System.Windows.Forms
 Public Class Form3
     Private ListOfGroupPosition As New List(Of GroupPosition)
-    Dim gpHeight As Integer = 200
     Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim arr = Helper.getListOfRanks(Form1.DGV1)
 
         For Each item In arr
             Dim GP As New GroupPosition
             With GP
-                ' Groups stack downward one gpHeight apart, so the third rank starts at y = 400.
-                .Location = New Point(5, ListOfGroupPosition.Count * gpHeight)
+                ' Each group starts where the one above ends, by its own Height (200 where nothing is
+                ' scaled, putting the third rank at y = 400).
+                .Location = New Point(5, ListOfGroupPosition.Count * .Height)
                 .Header.Text = item
                 For Each row As DataGridViewRow In Form1.DGV1.Rows
                     If row.Cells("Rank").Value = item Then
