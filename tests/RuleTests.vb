@@ -18,4 +18,27 @@ Public Class RuleTests
         Assert.Equal({"C/O"}, Column("Rank"))
         Assert.Equal({""}, Column("ShipName"))
     End Sub
+
+    <Fact>
+    Public Sub TotalsCarryDaysIntoMonthsAndMonthsIntoYears()
+        Dim f = Start("Sea Star|Tanker|5000|3000|2/O|20.01.2020|09.07.2020", "Polar|Tanker|7000|4000|2/O|20.01.2021|09.08.2021")
+        Assert.Equal({"5m 20d", "6m 20d"}, Column("ServicePeriod"))
+        Assert.Equal("1 y.  0 m.  10 d.", f.GrandTotal.Text)
+        f.DGV1.CurrentCell = f.DGV1.Rows(0).Cells(0)
+        Assert.Equal("0 y.  5 m.  20 d.", GetTotal(f.DGV1, True))
+    End Sub
+
+    <Fact>
+    Public Sub ResourceSavedAfterAMarkerIsReadBackAndReplaced()
+        Dim file = DataFile & ".bin"
+        IO.File.WriteAllText(file, "MZ program bytes")
+        SaveResToFile(file, "first", "#RES#")
+        Assert.Equal("first", ReadResFromFile(file, "#RES#"))
+        SaveResToFile(file, "second", "#RES#")
+        Assert.Equal("MZ program bytes#RES#second", IO.File.ReadAllText(file))
+        Dim missing As String = Nothing
+        Assert.Equal(1, AnswerYes(Sub() missing = ReadResFromFile(file & ".missing", "#RES#")))
+        Assert.Equal("", missing)
+        IO.File.Delete(file)
+    End Sub
 End Class
