@@ -55,41 +55,41 @@ Module Helper
     End Sub
 
     ''' <summary>
-    ''' Returns "&lt;Years&gt;m &lt;CurrentValue&gt;d", with leftover days carried at 30 per month;
-    ''' any exception yields "Error". For example, 10 Jan to 25 Mar gives Days 21, Months 25 and
-    ''' Years 1, and the 46 days carry to "2m 16d".
+    ''' Returns "&lt;WholeMonths&gt;m &lt;RemainingDays&gt;d", with leftover days carried at 30 per
+    ''' month; any exception yields "Error". For example, 10 Jan to 25 Mar gives FirstMonthDays 21,
+    ''' LastMonthDays 25 and WholeMonths 1, and the 46 days carry to "2m 16d".
     ''' </summary>
     Function Table_GetDateSpanText(ByVal fromDate As Date, Optional toDate As Date = Nothing) As String
 
         Try
-            Dim Days As Integer = CInt(DateAndTime.DateDiff(DateInterval.Day, fromDate, fromDate.AddMonths(1)) - fromDate.Day)
-            Dim Months As Integer = toDate.Day
-            Dim Years As Integer = CInt(DateAndTime.DateDiff(DateInterval.Month, fromDate.AddMonths(1), toDate))
-            Dim CurrentValue As Integer = 0
+            Dim FirstMonthDays As Integer = CInt(DateAndTime.DateDiff(DateInterval.Day, fromDate, fromDate.AddMonths(1)) - fromDate.Day)
+            Dim LastMonthDays As Integer = toDate.Day
+            Dim WholeMonths As Integer = CInt(DateAndTime.DateDiff(DateInterval.Month, fromDate.AddMonths(1), toDate))
+            Dim RemainingDays As Integer = 0
 
             ' A period starting on the 1st counts its first month as whole when it ends in a later
             ' month, whatever the year.
             If fromDate.Day = 1 And DateAndTime.DateDiff(DateInterval.Month, fromDate, toDate) > 0 Then
-                Days = 0
-                Years += 1
+                FirstMonthDays = 0
+                WholeMonths += 1
             End If
 
 
-            Dim DayRemain As Double = Days + Months
+            Dim DayRemain As Double = FirstMonthDays + LastMonthDays
             Dim CurrentMonthsCount As Integer = 0
 
             If DayRemain >= 30 Then
                 DayRemain /= 30
                 If DayRemain >= 1 Then
                     CurrentMonthsCount = CInt(Fix(DayRemain))
-                    Years += CurrentMonthsCount
-                    CurrentValue = CInt((DayRemain - CurrentMonthsCount) * 30)
+                    WholeMonths += CurrentMonthsCount
+                    RemainingDays = CInt((DayRemain - CurrentMonthsCount) * 30)
                 End If
             Else
-                CurrentValue = Days + Months
+                RemainingDays = FirstMonthDays + LastMonthDays
             End If
 
-            Return $"{Years}m {CurrentValue}d"
+            Return $"{WholeMonths}m {RemainingDays}d"
         Catch ex As Exception
             Return "Error"
         End Try
@@ -102,51 +102,51 @@ Module Helper
     Function GetTotal(ByVal DGV As DataGridView, Optional ByVal SelectedOnly As Boolean = False) As String
 
 
-        Dim ServiceYearsResult As Integer = 0
         Dim ServiceMonthsResult As Integer = 0
         Dim ServiceDaysResult As Integer = 0
+        Dim ServiceYearsResult As Integer = 0
 
         'Get Totals
         For Each Row As DataGridViewRow In If(SelectedOnly = False, DGV.Rows, DGV.SelectedRows)
             Dim ServicePeriod As String = Row.Cells("ServicePeriod").Value.ToString.Replace("m", "").Replace("d", "")
             ' An empty separator array splits on whitespace, so index 0 is the number before "m"
             ' and index 1 the number before "d".
-            ServiceYearsResult += CInt(ServicePeriod.Split(New Char() {})(0))
-            ServiceMonthsResult += CInt(ServicePeriod.Split(New Char() {})(1))
+            ServiceMonthsResult += CInt(ServicePeriod.Split(New Char() {})(0))
+            ServiceDaysResult += CInt(ServicePeriod.Split(New Char() {})(1))
         Next
 
         'Get days remaining (day => month) since 30 days = 1 month
 Recalculate:
-        ' Carries 12 of ServiceYearsResult into ServiceDaysResult, then 30 of ServiceMonthsResult
-        ' into ServiceYearsResult. The second carry can reach 12 again, hence the jump back. For
+        ' Carries 12 of ServiceMonthsResult into ServiceYearsResult, then 30 of ServiceDaysResult
+        ' into ServiceMonthsResult. The second carry can reach 12 again, hence the jump back. For
         ' example, 11 and 40 give "1 y.  0 m.  10 d.".
-        Dim TempResult As Double = ServiceYearsResult
+        Dim TempResult As Double = ServiceMonthsResult
         Dim TempUnits As Integer = 0
         If TempResult >= 12 Then
             TempResult /= 12
             If TempResult >= 1 Then
                 TempUnits = CInt(Fix(TempResult))
-                ServiceDaysResult += TempUnits
-                ServiceYearsResult = CInt((TempResult - TempUnits) * 12)
+                ServiceYearsResult += TempUnits
+                ServiceMonthsResult = CInt((TempResult - TempUnits) * 12)
             End If
         End If
 
         'Convert DAYS to MONTHS, but if the day is 30 we will add month
-        TempResult = ServiceMonthsResult
+        TempResult = ServiceDaysResult
         TempUnits = 0
         If TempResult >= 30 Then
             TempResult /= 30
             If TempResult >= 1 Then
                 TempUnits = CInt(Fix(TempResult))
-                ServiceYearsResult += TempUnits
-                ServiceMonthsResult = CInt((TempResult - TempUnits) * 30)
+                ServiceMonthsResult += TempUnits
+                ServiceDaysResult = CInt((TempResult - TempUnits) * 30)
             End If
         End If
 
         'Another check, we need to control months (if it is more than 12 and etc.)
-        If ServiceYearsResult >= 12 Then GoTo Recalculate
+        If ServiceMonthsResult >= 12 Then GoTo Recalculate
 
-        Return $"{ServiceDaysResult} y.  {ServiceYearsResult} m.  {ServiceMonthsResult} d."
+        Return $"{ServiceYearsResult} y.  {ServiceMonthsResult} m.  {ServiceDaysResult} d."
 
     End Function
 
