@@ -2,10 +2,7 @@ Imports System.Globalization
 Imports SeaServiceCalculator.Helper
 
 Public Class Form1
-    ''' <summary>
-    ''' Typed as Object, so SortColumn and Order below are resolved late-bound at run time.
-    ''' </summary>
-    Private lvwColumnSorter As Object = New DGV_ColumnSorter
+    Private ColumnSorter As New DGV_ColumnSorter
 
     Public Sub Set_RUSSIAN_Culture_Info()
         ' Russian culture, but with "." as decimal separator and dd.MM.yyyy dates; CDate in
@@ -41,20 +38,19 @@ Public Class Form1
     Public Sub ReadALLData()
         ' With no data file the grid stays empty and the totals keep their placeholder text.
         If IO.File.Exists(DataFilePath) Then
-            Dim s As String() = IO.File.ReadAllLines(DataFilePath, System.Text.Encoding.UTF8)
-            Dim sFoo As String = "|"
-            For Each item In s
+            Dim Lines As String() = IO.File.ReadAllLines(DataFilePath, System.Text.Encoding.UTF8)
+            For Each Line In Lines
                 Dim row(8) As String
                 ' Each line needs at least seven "|"-separated fields: name, type, GT, engine
                 ' power, rank, start date, end date, e.g.
                 ' "Name|Type|GT|Power|Rank|01.02.2020|15.03.2020". Fewer fields throw.
-                row(0) = item.Split(CChar(sFoo))(0)
-                row(1) = item.Split(CChar(sFoo))(1)
-                row(2) = item.Split(CChar(sFoo))(2)
-                row(3) = item.Split(CChar(sFoo))(3)
-                row(4) = item.Split(CChar(sFoo))(4)
-                row(5) = item.Split(CChar(sFoo))(5)
-                row(6) = item.Split(CChar(sFoo))(6)
+                row(0) = Line.Split("|"c)(0)
+                row(1) = Line.Split("|"c)(1)
+                row(2) = Line.Split("|"c)(2)
+                row(3) = Line.Split("|"c)(3)
+                row(4) = Line.Split("|"c)(4)
+                row(5) = Line.Split("|"c)(5)
+                row(6) = Line.Split("|"c)(6)
                 ' The service period is not stored; it is recomputed from the two dates on every
                 ' load.
                 row(7) = Table_GetDateSpanText(CDate(row(5)), CDate(row(6)))
@@ -67,8 +63,7 @@ Public Class Form1
 
     Private Sub btnAddNewRecord_Click(sender As Object, e As EventArgs) Handles btnAddNewRecord.Click
         ' ShipName   EnginePower  GT  Rank(YB,CO..)  StartDate  EndDate
-        Dim x As Form2 = Form2
-        With x
+        With Form2
             .Text = "Add New Record"
             .btnSave.Text = "Save"
             .cbShipName.Items.AddRange(getListOfShips(DGV1))
@@ -84,8 +79,7 @@ Public Class Form1
     End Sub
 
     Private Sub btnEditSelectedRecord_Click(sender As Object, e As EventArgs) Handles btnEditSelectedRecord.Click
-        Dim x As Form2 = Form2
-        With x
+        With Form2
             .cbShipName.Items.AddRange(getListOfShips(DGV1))
             .cbShipType.Items.AddRange(getListOfTypes(DGV1))
             .cbRank.Items.AddRange(getListOfRanks(DGV1))
@@ -177,20 +171,20 @@ Public Class Form1
                 Return
             ' Clicking the column already sorted on flips its direction; any other column starts
             ' ascending.
-            Case e.ColumnIndex = lvwColumnSorter.SortColumn
+            Case e.ColumnIndex = ColumnSorter.SortColumn
                 ' Reverse the current sort direction for this column. 
-                If (lvwColumnSorter.Order = SortOrder.Ascending) Then
-                    lvwColumnSorter.Order = SortOrder.Descending
+                If (ColumnSorter.Order = SortOrder.Ascending) Then
+                    ColumnSorter.Order = SortOrder.Descending
                 Else
-                    lvwColumnSorter.Order = SortOrder.Ascending
+                    ColumnSorter.Order = SortOrder.Ascending
                 End If
             Case Else
-                lvwColumnSorter.SortColumn = e.ColumnIndex
-                lvwColumnSorter.Order = SortOrder.Ascending
+                ColumnSorter.SortColumn = e.ColumnIndex
+                ColumnSorter.Order = SortOrder.Ascending
 
         End Select
         ' Perform the sort with these new sort options. 
-        Me.DGV1.Sort(Me.lvwColumnSorter)
+        Me.DGV1.Sort(Me.ColumnSorter)
         ' The sorted order is written back, so the file keeps the order of the last sort.
         SaveAllData()
     End Sub
