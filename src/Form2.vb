@@ -3,7 +3,7 @@ Public Class Form2
     ''' The caption sets the mode: "Save Changes" overwrites the grid's current row, and any other
     ''' caption appends a new row.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If btnSave.Text = "Save Changes" Then
             With Form1.DGV1.CurrentRow
                 .Cells("ShipName").Value = cbShipName.Text
@@ -38,7 +38,7 @@ Public Class Form2
         SaveAllData()
         Me.Close()
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbShipName.SelectedIndexChanged, cbShipName.TextChanged, cbRank.TextChanged, cbRank.SelectedIndexChanged
+    Private Sub cbShipNameOrRank_TextChanged(sender As Object, e As EventArgs) Handles cbShipName.SelectedIndexChanged, cbShipName.TextChanged, cbRank.TextChanged, cbRank.SelectedIndexChanged
         ' Save is enabled only while the control that raised the event has non-blank text.
         If sender.text.trim <> "" Then btnSave.Enabled = True Else btnSave.Enabled = False
     End Sub
