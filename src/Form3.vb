@@ -1,14 +1,9 @@
-Imports System
-Imports System.Collections.Generic
-Imports System.Drawing
-Imports System.Linq
-Imports System.Windows.Forms
 Public Class Form3
     Private ListOfGroupPosition As New List(Of GroupPosition)
     Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim arr = Helper.getListOfRanks(Form1.DGV1)
+        Dim Ranks = Helper.getListOfRanks(Form1.DGV1)
 
-        For Each item In arr
+        For Each item In Ranks
             Dim GP As New GroupPosition
             With GP
                 ' Each group starts where the one above ends, by its own Height (200 where nothing is
@@ -33,15 +28,15 @@ Public Class Form3
 
     Private Function GetTotalAnalyse(LV As ListView) As String
         Dim months As Integer = 0
-        Dim dayes As Integer = 0
+        Dim days As Integer = 0
         Dim years As Integer = 0
 
         For Each item As ListViewItem In LV.Items
             ' Once the m and d letters are removed, this expects months then days split by
             ' whitespace; a non-number makes CInt throw.
-            Dim Dates = item.SubItems(3).Text.Replace("m", "").Replace("d", "")
-            months += CInt(Dates.Split()(0))
-            dayes += CInt(Dates.Split()(1))
+            Dim Period = item.SubItems(3).Text.Replace("m", "").Replace("d", "")
+            months += CInt(Period.Split()(0))
+            days += CInt(Period.Split()(1))
         Next
 
         Dim result As Double
@@ -58,19 +53,19 @@ Start: result = months : wholepart = Nothing
         End If
 
 ' Counts 30 days as one month: 75 days adds 2 m. and leaves 15 d.
-DaysP: result = dayes : wholepart = Nothing
+DaysP: result = days : wholepart = Nothing
         If result >= 30 Then
             result = result / 30
             If result >= 1 Then
                 wholepart = Fix(result)
                 months += wholepart
-                dayes = (result - wholepart) * 30
+                days = (result - wholepart) * 30
             End If
         End If
 
         ' The day carry can lift months to 12 again, so the year carry repeats.
         If months >= 12 Then GoTo Start
 
-        Return $"{years} y.  {months} m.  {dayes} d."
+        Return $"{years} y.  {months} m.  {days} d."
     End Function
 End Class
